@@ -1,0 +1,72 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents RegisterVideoConverterPlusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DivXMovieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WMVMovieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DVDPALToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DVDNTSCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MPEG1MovieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents UserDefinedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenOutputDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ConfigureOutputDirectoryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PanelConvert As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelControl As System.Windows.Forms.Panel
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents MaskedTextBox2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents MaskedTextBox1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents LabelAudioCodec As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents LabelVideoCodec As System.Windows.Forms.Label
+    'ArchosToolStripMenuItem
+    Friend WithEvents ArchosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Archos605WifiHighQualityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox9 As System.Windows.Forms.PictureBox
+    Friend WithEvents picVideo As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents chkInterlace As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents IPadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IPad640x480MPEG4HighQualityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IPad640x480MPEG4MediumQualityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IPad640x480MPEG4LowQualityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VideoCoderX As AxVideoCoderXLib.AxVideoCoderX
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OggTheoraLowQualityToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+End Class
