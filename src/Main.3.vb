@@ -117,7 +117,7 @@ Partial Public Class Main
                 FileAttribute.Directory) <> FileAttribute.Directory Then
                     ' This test is case-sensitive and needs no dot, so "a.XML" is skipped and
                     ' "axml" is taken.
-                    If Right(entry, 3) = "xml" Then
+                    If Strings.Right(entry, 3) = "xml" Then
                         Dim extension As String
                         For i As Integer = 1 To Len(language.Langue(4))
                             If Mid(language.Langue(4), i, 1) = "." Then
@@ -163,7 +163,7 @@ Partial Public Class Main
             If entry <> "." And entry <> ".." Then
                 If (GetAttr(Application.StartupPath & "\profiles\" & entry) And
                             FileAttribute.Directory) <> FileAttribute.Directory Then
-                    If Right(entry, 3) = "xml" Then
+                    If Strings.Right(entry, 3) = "xml" Then
                         ' Existing files with the same name in the user folder are overwritten.
                         File.Copy(Application.StartupPath & "\profiles\" & entry, IniFile.defaultLocation & entry, True)
                     End If
@@ -189,11 +189,11 @@ Partial Public Class Main
             If entry <> "." And entry <> ".." Then
                 If (GetAttr(Application.StartupPath & "\lang\" & entry) And
                     FileAttribute.Directory) <> FileAttribute.Directory Then
-                    If Right(entry, 3) = "lng" Then
+                    If Strings.Right(entry, 3) = "lng" Then
 
                         ' Each file is loaded only to read its own Langue(4). After the loop, the
                         ' last listed file stays loaded as the current language.
-                        language.LoadLangue(Left(entry, Len(entry) - 4))
+                        language.LoadLangue(Strings.Left(entry, Len(entry) - 4))
                         Dim extension As String
                         For i As Integer = 1 To Len(language.Langue(4))
                             If Mid(language.Langue(4), i, 1) = "." Then
@@ -204,13 +204,13 @@ Partial Public Class Main
                                 ' The Bitmap constructor throws if the flag file is missing. The
                                 ' variable lives outside the loop, so a Langue(4) with no dot
                                 ' reuses the previous file's flag, or Nothing for the first.
-                                image = New Bitmap(Application.StartupPath & "\lang\flags\" & extension & ".png", True)
+                                image = New Bitmap(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\lang\flags\" & extension & ".png")), True)
                                 Exit For
                             End If
                         Next
 
                         Dim MenuElement As System.Windows.Forms.ToolStripMenuItem
-                        MenuElement = New ToolStripMenuItem(Left(entry, Len(entry) - 4), image, AddressOf windowNewMenu_Click)
+                        MenuElement = New ToolStripMenuItem(Strings.Left(entry, Len(entry) - 4), image, AddressOf windowNewMenu_Click)
                         LanguageToolStripMenuItem.DropDownItems.Add(MenuElement)
 
                     End If
@@ -225,7 +225,7 @@ Partial Public Class Main
 
         ' Mid is 1-based, so the scan runs from the last character down to the first.
         For lx As Integer = mFile.Length To 1 Step -1
-            If Mid(mFile, lx, 1) = "\" Then
+            If Mid(mFile, lx, 1) = "\" Or Mid(mFile, lx, 1) = "/" Then
                 sFiltered = Mid(mFile, 1, lx)
                 Exit For
             End If

@@ -82,7 +82,7 @@ sort:
 
         ' Returns the text after the last backslash, or "" if there is none.
         For i = mPath.Length To 1 Step -1
-            If Mid(mPath, i, 1) = "\" Then
+            If Mid(mPath, i, 1) = "\" Or Mid(mPath, i, 1) = "/" Then
                 monNewFile = Mid(mPath, i + 1, mPath.Length - i)
                 Exit For
             End If
@@ -157,7 +157,7 @@ sort:
         Return Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
     End Function
 
-    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         IniFile.EcrireINI("VideoConverter", "OutputPath", TextBox1.Text)
   
@@ -179,7 +179,7 @@ sort:
 
     End Sub
 
-    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The INI path must be resolved before any LireINI or EcrireINI call below.
         IniFile.getDefaultIniPath()
         moveOldProfiles()

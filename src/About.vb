@@ -1,0 +1,4 @@
+' SKELETON - to be filled
+Public Class About
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+' SKELETON - to be filled
+Public Class FirstLanguage
+    Inherits Form
+End Class

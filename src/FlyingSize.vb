@@ -1,0 +1,4 @@
+' SKELETON - to be filled
+Public Class FlyingSize
+    Inherits Form
+End Class
