@@ -95,7 +95,7 @@ Partial Public Class Main
         ComboAudio.Text = profile.audioCodec
         ComboFrequency.Text = profile.audioFrequency
         ComboChannel.Text = profile.audioChannel
-        ComboAudioBitRate.Text = profile.audioChannel
+        ComboAudioBitRate.Text = profile.audioBitrate
         CheckBox3.Checked = Not profile.audioDisable
     End Sub
 
