@@ -368,6 +368,62 @@ WhereIsError:
         selectMyTitle()
     End Sub
 
+    Private Sub MaskedTextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox1.Enter
+        MaskedTextBox1.BackColor = Color.Orange
+        MaskedTextBox2.BackColor = Color.White
+        TrackBar1.Value = StringToTime(MaskedTextBox1.Text)
+    End Sub
+
+    Private Sub MaskedTextBox2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox2.Enter
+        MaskedTextBox2.BackColor = Color.Orange
+        MaskedTextBox1.BackColor = Color.White
+        TrackBar1.Value = StringToTime(MaskedTextBox2.Text)
+    End Sub
+
+    ''' <summary>
+    ''' The orange box is the active one: a move of the bar becomes its time and the selected row's
+    ''' start (column 1) or end (column 2). Only the user's moves count; selectMyTitle and
+    ''' clearContents move the bar, and change its maximum, while they load or clear a row.
+    ''' </summary>
+    Private Sub TrackBar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
+        If Not TrackBar1.Focused Or ListView1.SelectedItems.Count <= 0 Then Exit Sub
+        If MaskedTextBox1.BackColor = Color.Orange Then
+            MaskedTextBox1.Text = timeToString(TrackBar1.Value)
+            ListView1.SelectedItems(0).SubItems(1).Text = MaskedTextBox1.Text
+        Else
+            MaskedTextBox2.Text = timeToString(TrackBar1.Value)
+            ListView1.SelectedItems(0).SubItems(2).Text = MaskedTextBox2.Text
+        End If
+        VideoCoderX.previewVideoAt(TrackBar1.Value)
+    End Sub
+
+    Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
+        If Not NumericUpDown1.ContainsFocus Then Exit Sub
+        MaskedTextBox1.BackColor = Color.Orange
+        MaskedTextBox2.BackColor = Color.White
+        TrackBar1.Focus()
+        TrackBar1.Value = NumericUpDown1.Value
+    End Sub
+
+    Private Sub NumericUpDown2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
+        If Not NumericUpDown2.ContainsFocus Then Exit Sub
+        MaskedTextBox2.BackColor = Color.Orange
+        MaskedTextBox1.BackColor = Color.White
+        TrackBar1.Focus()
+        TrackBar1.Value = NumericUpDown2.Value
+    End Sub
+
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
+        If ListView1.SelectedItems.Count <= 0 Or ComboBox3.SelectedIndex < 0 Then Exit Sub
+        VideoCoderX.retrieveAudioStream(ComboBox3.SelectedIndex)
+        ListView1.SelectedItems(0).SubItems(3).Text = "[" & Trim(Str(VideoCoderX.currentAudioID)) & "]"
+        selectStreams(ComboBox2.SelectedIndex, ComboBox3.SelectedIndex)
+    End Sub
+
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+        VideoCoderX.setPreview(CheckBox2.Checked)
+    End Sub
+
     Private Sub AfficheStreamsInformation()
 
         ComboBox2.Items.Clear()
@@ -585,6 +641,14 @@ WhereIsError:
 
     Private Sub ToolStripButton4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton4.MouseLeave
         changeForeColorToolBar(ToolStripButton4, False)
+    End Sub
+
+    Private Sub ToolStripButton6_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton6.MouseEnter
+        changeForeColorToolBar(ToolStripButton6, True)
+    End Sub
+
+    Private Sub ToolStripButton6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton6.MouseLeave
+        changeForeColorToolBar(ToolStripButton6, False)
     End Sub
 
 

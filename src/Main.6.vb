@@ -598,7 +598,30 @@ Partial Public Class Main
   End Sub
 
   Private Sub RegisterVideoConverterPlusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterVideoConverterPlusToolStripMenuItem.Click
+    register.ShowDialog()
+  End Sub
 
+  Private Sub OpenOutputDirectoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOutputDirectoryToolStripMenuItem.Click, ToolStripButton6.Click
+    Dim lret As Long = IniFile.ShellExecLaunchFile(TextBox1.Text, "", "")
+  End Sub
+
+  Private Sub ConfigureOutputDirectoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigureOutputDirectoryToolStripMenuItem.Click
+    TabControl1.SelectedTab = TabPage2
+    ButtonPath.PerformClick()
+  End Sub
+
+  Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    customprofiles.ShowDialog()
+  End Sub
+
+  Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    ProfilesToolStripMenuItem.ShowDropDown()
+  End Sub
+
+  Private Sub ProfilesToolStripMenuItem_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProfilesToolStripMenuItem.MouseEnter
+    ' getAllProfiles appends, so the list is emptied first to show profiles saved, renamed or deleted since.
+    UserDefinedToolStripMenuItem.DropDownItems.Clear()
+    getAllProfiles()
   End Sub
 
   Private Sub HSWMV1280x720ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HSWMV1280x720ToolStripMenuItem.Click

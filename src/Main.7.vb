@@ -104,6 +104,7 @@ Partial Public Class Main
     Private Sub VideoCoderX_finsihTranscode(sender As Object, e As System.EventArgs) Handles VideoCoderX.finsihTranscode
         Try
 
+            showErrors()
             unActivationConvertRunning(True)
             selectMyTitle()
             ListView1.Items(myIndexConvert).Checked = False
