@@ -476,6 +476,10 @@ Public Class AxVideoCoderX
         pictureHandle = hwnd
     End Sub
 
+    Private Function PreviewBox() As PictureBox
+        Return TryCast(Control.FromHandle(New IntPtr(pictureHandle)), PictureBox)
+    End Function
+
     ' Nothing to start: ffmpeg runs for each job.
     Public Sub init()
     End Sub
@@ -491,7 +495,7 @@ Public Class AxVideoCoderX
 
     ' A time past the end shows the last whole second.
     Public Sub previewVideoAt(ByVal seconds As Integer)
-        Dim box As PictureBox = TryCast(Control.FromHandle(New IntPtr(pictureHandle)), PictureBox)
+        Dim box As PictureBox = PreviewBox()
         If box Is Nothing Or videoStreams.Count = 0 Then Exit Sub
         If seconds >= GetDuration() Then seconds = Math.Max(0, GetDuration() - 1)
 
@@ -515,7 +519,7 @@ Public Class AxVideoCoderX
     End Sub
 
     Public Sub clearVideo()
-        Dim box As PictureBox = TryCast(Control.FromHandle(New IntPtr(pictureHandle)), PictureBox)
+        Dim box As PictureBox = PreviewBox()
         If box IsNot Nothing Then box.Image = Nothing
         If shownImage IsNot Nothing Then shownImage.Dispose()
         shownImage = Nothing
