@@ -47,13 +47,12 @@ Public Class HandlerTests
                  Assert.Equal(Drawing.Color.Orange, w.MaskedTextBox2.BackColor)
                  Assert.Equal(5, w.TrackBar1.Value)
                  w.TrackBar1.Focus()
-                 w.TrackBar1.Value = 3
+                 w.TrackBar1.Value = 4
                  Assert.Equal("00:00:01", row.SubItems(1).Text)
-                 Assert.Equal("00:00:03", row.SubItems(2).Text)
-                 w.NumericUpDown2.Focus()
-                 w.NumericUpDown2.Value = 4
                  Assert.Equal("00:00:04", row.SubItems(2).Text)
+                 w.NumericUpDown2.Focus()
                  w.NumericUpDown2.Value = 3
+                 Assert.Equal("00:00:03", row.SubItems(2).Text)
              End Sub)
         Dim output As String = ConvertChecked(w, outFolder)
         Assert.InRange(Double.Parse(Probe(output, "-show_entries format=duration"), Globalization.CultureInfo.InvariantCulture), 1.8, 2.3)
