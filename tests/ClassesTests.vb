@@ -102,7 +102,7 @@ Public Class ClassesTests
         OnUi(Sub() securite.ModePlus = True)
         Try
             Dim saved As String = Settings(w)
-            Dim profiles As customprofiles = DialogFrom(Sub() FreeVideoConverter.My.MyProject.Forms.customprofiles.ShowDialog(w))
+            Dim profiles As customprofiles = DialogFrom(Sub() w.Button3.PerformClick())
             OnUi(Sub() profiles.TextBox1.Text = "Test profile")
             Dim message As Form = DialogOver(Sub() profiles.Button3.PerformClick(), profiles)
             ClickButton(message, "OK")
@@ -116,8 +116,7 @@ Public Class ClassesTests
             Dim changed As String = Settings(w)
             Assert.NotEqual(saved, changed)
 
-            OnUi(Sub() w.UserDefinedToolStripMenuItem.DropDownItems.Clear())
-            CallPrivate(w, "getAllProfiles")
+            CallPrivate(w, "ProfilesToolStripMenuItem_MouseEnter", w.ProfilesToolStripMenuItem, EventArgs.Empty)
             Dim item As ToolStripMenuItem = OnUi(Function() w.UserDefinedToolStripMenuItem.DropDownItems.Cast(Of ToolStripMenuItem)().Single(Function(i) i.Text = "Test profile"))
             ' In the free mode the user profile brings the About box and applies nothing.
             OnUi(Sub() securite.ModePlus = False)
@@ -130,7 +129,7 @@ Public Class ClassesTests
             Assert.Equal(saved, Settings(w))
 
             ' Listed in the profiles dialog; renamed (to a shorter name, so the file is rewritten whole); deleted.
-            profiles = DialogFrom(Sub() FreeVideoConverter.My.MyProject.Forms.customprofiles.ShowDialog(w))
+            profiles = DialogFrom(Sub() w.Button3.PerformClick())
             Dim row As ListViewItem = OnUi(Function() profiles.listProfiles.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Test profile"))
             file = IniFile.defaultLocation & OnUi(Function() row.SubItems(1).Text)
             OnUi(Sub() row.Selected = True)
@@ -171,7 +170,7 @@ Public Class ClassesTests
         Assert.False(CBool(added))
 
         Dim count As Integer = Directory.GetFiles(IniFile.defaultLocation).Length
-        Dim profiles As customprofiles = DialogFrom(Sub() FreeVideoConverter.My.MyProject.Forms.customprofiles.ShowDialog(w))
+        Dim profiles As customprofiles = DialogFrom(Sub() w.Button3.PerformClick())
         about = DialogOver(Sub() profiles.Button3.PerformClick(), profiles)
         Assert.NotNull(about)
         Click(about.Button1)
