@@ -18,7 +18,7 @@ Public Class HandlerTests
     End Function
 
     Private Function ConvertChecked(ByVal w As Main, ByVal outFolder As String) As String
-        CallPrivate(w, "launchTranscode")
+        OnUi(Sub() w.ToolStripButton2.PerformClick())
         Assert.True(WaitFor(Function() w.ListView1.CheckedItems.Count = 0 AndAlso w.PanelControl.Visible, 120), "the conversion did not end")
         Return Directory.GetFiles(outFolder).Single()
     End Function
@@ -76,7 +76,7 @@ Public Class HandlerTests
         Dim w As Main = MainWindow()
         Dim outFolder As String = AddOnly(w, MakeClip("fails.avi", 1))
         OnUi(Sub() w.TextBox1.Text = Path.Combine(outFolder, "missing", "folder"))
-        CallPrivate(w, "launchTranscode")
+        OnUi(Sub() w.ToolStripButton2.PerformClick())
         Assert.True(WaitFor(Function() w.ListView1.CheckedItems.Count = 0 AndAlso w.PanelControl.Visible, 60))
         OnUi(Sub()
                  Dim log As List(Of String) = w.ListBox1.Items.Cast(Of String)().ToList()
