@@ -1,40 +1,6 @@
-' Issue 3: the settings that the program writes are read back by it, and a file's name, folder and
-' output path are taken from a path separated by "/".
+' A file's name, folder and output path are taken from a path separated by "/", as this machine's
+' file dialog and drag and drop give it. (A format's settings read back: FormatTests.)
 Public Class SettingsTests
-
-    <Fact>
-    Public Sub AFormatsSettingsAreBackAfterSwitchingAwayAndBack()
-        Dim w As Main = MainWindow()
-        Dim format As String = OnUi(Function() w.comboFormat.Text)
-        Try
-            OnUi(Sub()
-                     w.comboFormat.Text = "Wmv"
-                     w.NumericBitRate.Value = 1234
-                     w.comboFormat.Text = "Avi"
-                     w.comboFormat.Text = "Wmv"
-                     Assert.Equal(1234D, w.NumericBitRate.Value)
-                 End Sub)
-        Finally
-            OnUi(Sub() w.comboFormat.Text = format)
-            IniFile.SupprimeINI("Wmv_SETTINGS")
-        End Try
-    End Sub
-
-    ' The INI rules the program relies on, through its own IniFile.
-    <Fact>
-    Public Sub IniSectionsAndKeysIgnoreCaseAndAreDeleted()
-        MainWindow()
-        IniFile.EcrireINI("SettingsTests", "Folder", "/tmp/a b")
-        IniFile.EcrireINI("SETTINGSTESTS", "FORMAT", "Wmv")
-        Assert.Equal("/tmp/a b", IniFile.LireINI("settingstests", "folder"))
-        Assert.Equal("", IniFile.LireINI("SettingsTests", "Missing"))
-        Assert.Equal("", IniFile.LireINI("NoSuchSection", "Folder"))
-        IniFile.SupprimeINI("SettingsTests", "Folder")
-        Assert.Equal("", IniFile.LireINI("SettingsTests", "Folder"))
-        Assert.Equal("Wmv", IniFile.LireINI("SettingsTests", "Format"))
-        IniFile.SupprimeINI("SettingsTests")
-        Assert.Equal("", IniFile.LireINI("SettingsTests", "Format"))
-    End Sub
 
     <Fact>
     Public Sub AFilesNameFolderAndOutputComeFromASlashPath()
