@@ -340,9 +340,12 @@ WhereIsError:
 
             ' Maxima must be raised to the file's duration before TrackBar1.Value is set below,
             ' because a TrackBar value above its Maximum throws and would land in the error box.
+            isLoadingRow = True
             TrackBar1.Maximum = VideoCoderX.GetDuration()
             NumericUpDown1.Maximum = VideoCoderX.GetDuration()
             NumericUpDown2.Maximum = VideoCoderX.GetDuration()
+            NumericUpDown1.Value = StringToTime(MaskedTextBox1.Text)
+            NumericUpDown2.Value = StringToTime(MaskedTextBox2.Text)
 
             MaskedTextBox1.BackColor = Color.Orange
             MaskedTextBox2.BackColor = Color.White
@@ -361,6 +364,7 @@ WhereIsError:
         Catch expt As Exception
             MsgBox("ListViewSelectedIndexChanged error", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Free Video Converter")
         End Try
+        isLoadingRow = False
 
     End Sub
 
@@ -368,13 +372,16 @@ WhereIsError:
         selectMyTitle()
     End Sub
 
-    Private Sub MaskedTextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox1.Enter
+    ' True while selectMyTitle loads a row: the bar and arrows it moves then change no row's times.
+    Dim isLoadingRow As Boolean
+
+    Private Sub MaskedTextBox1_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox1.Enter, MaskedTextBox1.Click
         MaskedTextBox1.BackColor = Color.Orange
         MaskedTextBox2.BackColor = Color.White
         TrackBar1.Value = StringToTime(MaskedTextBox1.Text)
     End Sub
 
-    Private Sub MaskedTextBox2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox2.Enter
+    Private Sub MaskedTextBox2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaskedTextBox2.Enter, MaskedTextBox2.Click
         MaskedTextBox2.BackColor = Color.Orange
         MaskedTextBox1.BackColor = Color.White
         TrackBar1.Value = StringToTime(MaskedTextBox2.Text)
@@ -382,34 +389,37 @@ WhereIsError:
 
     ''' <summary>
     ''' The orange box is the active one: a move of the bar becomes its time and the selected row's
-    ''' start (column 1) or end (column 2). Only the user's moves count; selectMyTitle and
-    ''' clearContents move the bar, and change its maximum, while they load or clear a row.
+    ''' start (column 1) or end (column 2), and the arrows beside it step from there. The bar
+    ''' changes no time while selectMyTitle loads a row; clearContents leaves no row selected.
     ''' </summary>
     Private Sub TrackBar1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
-        If Not TrackBar1.Focused Or ListView1.SelectedItems.Count <= 0 Then Exit Sub
+        If isLoadingRow Or ListView1.SelectedItems.Count <= 0 Then Exit Sub
         If MaskedTextBox1.BackColor = Color.Orange Then
             MaskedTextBox1.Text = timeToString(TrackBar1.Value)
             ListView1.SelectedItems(0).SubItems(1).Text = MaskedTextBox1.Text
+            NumericUpDown1.Value = TrackBar1.Value
         Else
             MaskedTextBox2.Text = timeToString(TrackBar1.Value)
             ListView1.SelectedItems(0).SubItems(2).Text = MaskedTextBox2.Text
+            NumericUpDown2.Value = TrackBar1.Value
         End If
         VideoCoderX.previewVideoAt(TrackBar1.Value)
     End Sub
 
+    ' The arrows act when they change the time that their box shows; the bar then moves there.
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown1.ValueChanged
-        If Not NumericUpDown1.ContainsFocus Then Exit Sub
+        If isLoadingRow Or NumericUpDown1.Value = StringToTime(MaskedTextBox1.Text) Then Exit Sub
         MaskedTextBox1.BackColor = Color.Orange
         MaskedTextBox2.BackColor = Color.White
-        TrackBar1.Focus()
+        If TrackBar1.Value = NumericUpDown1.Value Then TrackBar1_ValueChanged(sender, e)
         TrackBar1.Value = NumericUpDown1.Value
     End Sub
 
     Private Sub NumericUpDown2_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumericUpDown2.ValueChanged
-        If Not NumericUpDown2.ContainsFocus Then Exit Sub
+        If isLoadingRow Or NumericUpDown2.Value = StringToTime(MaskedTextBox2.Text) Then Exit Sub
         MaskedTextBox2.BackColor = Color.Orange
         MaskedTextBox1.BackColor = Color.White
-        TrackBar1.Focus()
+        If TrackBar1.Value = NumericUpDown2.Value Then TrackBar1_ValueChanged(sender, e)
         TrackBar1.Value = NumericUpDown2.Value
     End Sub
 

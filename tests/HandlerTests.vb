@@ -34,28 +34,38 @@ Public Class HandlerTests
         End Using
     End Function
 
+    ' The bar and the arrows as Mono moves them, with no focus; loading a shorter row after them
+    ' lowers the arrows' maxima below their values and changes no row's times.
     <Fact>
     Public Sub ATrimmedClipConvertsThatPartOnly()
         Dim w As Main = MainWindow()
         Dim outFolder As String = AddOnly(w, MakeClip("trim.avi", 5))
+        CallPrivate(w, "AddInList", MakeClip("short.avi", 1))
         OnUi(Sub()
                  Dim row As ListViewItem = w.ListView1.SelectedItems(0)
-                 w.MaskedTextBox1.Focus()
-                 w.TrackBar1.Focus()
                  w.TrackBar1.Value = 1
                  w.MaskedTextBox2.Focus()
                  Assert.Equal(Drawing.Color.Orange, w.MaskedTextBox2.BackColor)
                  Assert.Equal(5, w.TrackBar1.Value)
-                 w.TrackBar1.Focus()
                  w.TrackBar1.Value = 4
                  Assert.Equal("00:00:01", row.SubItems(1).Text)
                  Assert.Equal("00:00:04", row.SubItems(2).Text)
-                 w.NumericUpDown2.Focus()
-                 w.NumericUpDown2.Value = 3
+                 w.NumericUpDown2.DownButton()
+                 w.NumericUpDown1.UpButton()
+                 Assert.Equal(Drawing.Color.Orange, w.MaskedTextBox1.BackColor)
+                 Assert.Equal(2, w.TrackBar1.Value)
+                 Dim shorter As ListViewItem = w.ListView1.Items(w.ListView1.Items.Count - 1)
+                 shorter.Checked = False
+                 row.Selected = False
+                 shorter.Selected = True
+                 shorter.Selected = False
+                 row.Selected = True
+                 Assert.Equal("00:00:00", shorter.SubItems(1).Text)
+                 Assert.Equal("00:00:02", row.SubItems(1).Text)
                  Assert.Equal("00:00:03", row.SubItems(2).Text)
              End Sub)
         Dim output As String = ConvertChecked(w, outFolder)
-        Assert.InRange(Double.Parse(Probe(output, "-show_entries format=duration"), Globalization.CultureInfo.InvariantCulture), 1.8, 2.3)
+        Assert.InRange(Double.Parse(Probe(output, "-show_entries format=duration"), Globalization.CultureInfo.InvariantCulture), 0.8, 1.3)
     End Sub
 
     <Fact>
