@@ -66,6 +66,28 @@ Public Class VideoCoderTests
         Next
     End Sub
 
+    ' Issue 14: checked, "preview video during conversion" renews the picture while a file converts.
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub ThePictureFollowsAConversionOnlyWithPreviewChecked(ByVal preview As Boolean)
+        Dim w As Main = MainWindow()
+        Dim row As Integer = AddClips(w, MakeClip("preview.avi", 40))
+        ChooseAviInto(w, "preview-" & preview)
+        ' The picture of the file once it starts, which selecting its row shows.
+        Dim before As Drawing.Image = OnUi(Function()
+                                               w.CheckBox2.Checked = preview
+                                               w.ToolStripButton2.PerformClick()
+                                               Return w.picVideo.Image
+                                           End Function)
+        Dim changed As Boolean = False
+        Assert.True(WaitFor(Function()
+                                If Not w.ListView1.Enabled And w.picVideo.Image IsNot before Then changed = True
+                                Return Not w.ListView1.Items(row).Checked And w.ToolStripButton2.Enabled
+                            End Function))
+        Assert.Equal(preview, changed)
+    End Sub
+
     <Fact>
     Public Sub CancelEndsTheBatch()
         Dim w As Main = MainWindow()

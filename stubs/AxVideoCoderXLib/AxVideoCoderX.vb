@@ -2,7 +2,7 @@
 ' work with. No COM runs here: this plain Windows Forms control reads files with ffprobe, and
 ' converts them and draws preview frames with ffmpeg.
 '
-' Encoder substitutions for this machine's ffmpeg (see shared/PROJECT.md):
+' Encoder substitutions for this machine's ffmpeg:
 ' - WMV9 (video 9) has no encoder: WMV8 (wmv2) is written instead, which asf takes as well.
 ' - MS-Mpeg4-V1 (video 11) has no encoder: MS-Mpeg4-V2 (msmpeg4v2) is written instead.
 ' - AMR narrow band (audio 5) and AMR wide band (audio 7) have no encoder: AAC is written instead,
@@ -64,6 +64,7 @@ Public Class AxVideoCoderX
     Private pictureHandle As Integer
     Private shownImage As Image
     Private previewOn As Boolean
+    Private previewedAt As Double
 
     Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
     End Sub
@@ -257,6 +258,7 @@ Public Class AxVideoCoderX
         cancelled = False
         position = 0
         rate = 0
+        previewedAt = -1
         convertLength = If(lengthTime > 0, lengthTime, Number(fileInfo, "duration") - startTime)
         clock.Restart()
         Try
@@ -337,6 +339,11 @@ Public Class AxVideoCoderX
     Private Sub ShowProgress(ByVal seconds As Double, ByVal fps As Double)
         position = Math.Max(0, seconds)
         rate = fps
+        ' With the preview on, the input's frame at the conversion's position, once a second at most.
+        If previewOn And clock.Elapsed.TotalSeconds >= previewedAt + 1 Then
+            previewedAt = clock.Elapsed.TotalSeconds
+            previewVideoAt(startTime + position)
+        End If
         Dim percent As Integer = 0
         If convertLength > 0 Then percent = Math.Min(100, 100 * position / convertLength)
         RaiseEvent convertRunning(Me, New _DVideoCoderXEvents_convertRunningEvent(percent))
@@ -488,7 +495,7 @@ Public Class AxVideoCoderX
         cancelConvert()
     End Sub
 
-    ' Showing frames during a conversion is a renderer's work, which this stand-in does not do.
+    ' On, each progress of a conversion may show its frame (see ShowProgress).
     Public Sub setPreview(ByVal preview As Boolean)
         previewOn = preview
     End Sub
