@@ -157,7 +157,9 @@ sort:
         Return Environment.GetFolderPath(Environment.SpecialFolder.Desktop)
     End Function
 
-    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    ' Closing, not Closed: under Mono, Application.Exit (File > Quit, NewVersion's Download) raises
+    ' FormClosing alone.
+    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         IniFile.EcrireINI("VideoConverter", "OutputPath", TextBox1.Text)
   

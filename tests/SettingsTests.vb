@@ -30,4 +30,21 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    ' Issue 12: File > Quit and Download end with Application.Exit, which under Mono raises
+    ' FormClosing alone; the output folder, format and folder choice are saved all the same.
+    <Fact>
+    Public Sub ClosingAsApplicationExitDoesSavesTheOutputSettings()
+        Dim w As Main = MainWindow()
+        Dim folder As String = Path.Combine(WorkFolder, "kept")
+        OnUi(Sub()
+                 w.TextBox1.Text = folder
+                 w.comboFormat.Text = "3gp"
+                 w.checkFilePath.Checked = Not w.checkFilePath.Checked
+             End Sub)
+        CallPrivate(w, "OnFormClosing", New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
+        Assert.Equal(folder, IniFile.LireINI("VideoConverter", "OutputPath"))
+        Assert.Equal("3gp", IniFile.LireINI("VideoConverter", "DefaultOuputFormat"))
+        Assert.Equal(If(OnUi(Function() w.checkFilePath.Checked), "TRUE", "FALSE"), IniFile.LireINI("VideoConverter", "Modepath"))
+    End Sub
+
 End Class
