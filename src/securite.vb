@@ -32,22 +32,11 @@ Module securite
     End Sub
 
     ''' <summary>
-    ''' The serial expected for a name: 16 letters and digits drawn from a checksum of its
-    ''' characters, so the same name always gives the same serial, and small or capital letters
-    ''' change it.
+    ''' Stand-in for the maker's serial rule, which is not in these files: it gives " " for every
+    ''' name, which no serial equals, since register and SwitchToPlusMode trim the serial they
+    ''' compare. So every name and serial is refused, and the program stays free.
     ''' </summary>
     Public Function TotalerNEW(ByVal name As String) As String
-        Const signs As String = "ABCDEFGHJKLMNPQRSTUVWXYZ23456789"
-        Dim total As Long = 7
-        Dim result As String = ""
-        Dim i As Integer
-        For i = 1 To Len(name)
-            total = (total * 31 + AscW(Mid(name, i, 1))) Mod 2147483647
-        Next
-        For i = 1 To 16
-            total = (total * 48271 + i) Mod 2147483647
-            result = result & Mid(signs, (total Mod 32) + 1, 1)
-        Next
-        Return result
+        Return " "
     End Function
 End Module

@@ -155,12 +155,15 @@ Public Class ClassesTests
     <Fact>
     Public Sub FreeModeRefusesFlvProfileSavingAndBitratesOver9000WithTheAboutBox()
         Dim w As Main = MainWindow()
-        ' A saved licence whose serial is not the one of its name leaves the program free.
-        IniFile.EcrireINI("LICENCE", "Nom", "Some User")
-        IniFile.EcrireINI("LICENCE", "Code", "NOTASERIAL")
-        OnUi(Sub() securite.SwitchToPlusMode())
-        IniFile.SupprimeINI("LICENCE")
-        Assert.False(OnUi(Function() securite.ModePlus))
+        ' Issue 13: no saved licence passes, neither the serial that the first serial rule made for
+        ' its name, with no server to ask, nor an empty one.
+        For Each code As String In {"CSZU872SLG3NNVJK", ""}
+            IniFile.EcrireINI("LICENCE", "Nom", "Some User")
+            IniFile.EcrireINI("LICENCE", "Code", code)
+            OnUi(Sub() securite.SwitchToPlusMode())
+            IniFile.SupprimeINI("LICENCE")
+            Assert.False(OnUi(Function() securite.ModePlus))
+        Next
 
         Dim added As Object = Nothing
         Dim about As About = DialogFrom(Sub() added = CallPrivate(w, "canAddFile", "/tmp/clip.flv"))

@@ -1,5 +1,5 @@
-' Issue 8: the update check and the licence check against the update server stand-in
-' (stubs/UpdateServer), which the Test target's http_proxy points the program at.
+' Issue 8: the update check against the update server stand-in (stubs/UpdateServer), which the
+' Test target's http_proxy points the program at; the register dialog with that server down.
 Public Class ServerTests
 
     ' Starts the stand-in on http_proxy's port with the given folder (the shipped one when Nothing)
@@ -52,13 +52,15 @@ Public Class ServerTests
         End Try
     End Sub
 
+    ' Issue 13: with no server to ask, the serial that the first serial rule made for the name is
+    ' refused as any other.
     <Fact>
-    Public Sub RegisterRefusesAWrongSerialAndTheServerRefusesTheLicence()
+    Public Sub RegisterRefusesTheSerialOfTheNameWithTheServerDown()
         Dim w As Main = MainWindow()
         Dim dialog As register = DialogFrom(Sub() FreeVideoConverter.My.MyProject.Forms.register.ShowDialog(w))
         OnUi(Sub()
                  dialog.TextBox1.Text = "Test User"
-                 dialog.TextBox2.Text = "WRONG-SERIAL"
+                 dialog.TextBox2.Text = "ZW6KY9T26G8Z624V"
                  dialog.Button2.PerformClick()
                  Assert.Equal("", dialog.TextBox1.Text)
                  Assert.Equal("", dialog.TextBox2.Text)
@@ -66,13 +68,6 @@ Public Class ServerTests
              End Sub)
         Assert.False(securite.ModePlus)
         CloseDialog(dialog)
-
-        Dim server As Process = StartServer()
-        Try
-            Assert.Equal("0", OnUi(Function() w.myCheckLicence("WRONG-SERIAL", "Test User")))
-        Finally
-            StopServer(server)
-        End Try
     End Sub
 
 End Class
