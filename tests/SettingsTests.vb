@@ -36,15 +36,24 @@ Public Class SettingsTests
     Public Sub ClosingAsApplicationExitDoesSavesTheOutputSettings()
         Dim w As Main = MainWindow()
         Dim folder As String = Path.Combine(WorkFolder, "kept")
-        OnUi(Sub()
-                 w.TextBox1.Text = folder
-                 w.comboFormat.Text = "3gp"
-                 w.checkFilePath.Checked = Not w.checkFilePath.Checked
-             End Sub)
-        CallPrivate(w, "OnFormClosing", New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
-        Assert.Equal(folder, IniFile.LireINI("VideoConverter", "OutputPath"))
-        Assert.Equal("3gp", IniFile.LireINI("VideoConverter", "DefaultOuputFormat"))
-        Assert.Equal(If(OnUi(Function() w.checkFilePath.Checked), "TRUE", "FALSE"), IniFile.LireINI("VideoConverter", "Modepath"))
+        Dim before() As Object = OnUi(Function() New Object() {w.TextBox1.Text, w.checkFilePath.Checked, w.comboFormat.Text})
+        Try
+            OnUi(Sub()
+                     w.TextBox1.Text = folder
+                     w.comboFormat.Text = "3gp"
+                     w.checkFilePath.Checked = Not w.checkFilePath.Checked
+                 End Sub)
+            CallPrivate(w, "OnFormClosing", New FormClosingEventArgs(CloseReason.ApplicationExitCall, False))
+            Assert.Equal(folder, IniFile.LireINI("VideoConverter", "OutputPath"))
+            Assert.Equal("3gp", IniFile.LireINI("VideoConverter", "DefaultOuputFormat"))
+            Assert.Equal(If(OnUi(Function() w.checkFilePath.Checked), "TRUE", "FALSE"), IniFile.LireINI("VideoConverter", "Modepath"))
+        Finally
+            OnUi(Sub()
+                     w.TextBox1.Text = before(0)
+                     w.checkFilePath.Checked = before(1)
+                     w.comboFormat.Text = before(2)
+                 End Sub)
+        End Try
     End Sub
 
 End Class
