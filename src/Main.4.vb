@@ -172,11 +172,11 @@ sort:
 
         VideoCoderX.unInit()
 
-        ' Every process with this name is killed, which can include this one, so the settings and
-        ' the component shutdown above have to run first.
+        ' This process is killed, so the settings and the component shutdown above have to run
+        ' first; other instances with this name keep running.
         Dim mProcesses() As Process = Process.GetProcessesByName("FreeVideoConverter")
         For Each monP As Process In mProcesses
-            monP.Kill()
+            If monP.Id = Process.GetCurrentProcess().Id Then monP.Kill()
         Next
 
     End Sub

@@ -36,9 +36,14 @@ Public Class SettingsTests
 
     ' Issue 12: File > Quit and Download end with Application.Exit, which under Mono raises
     ' FormClosing alone; the output folder, format and folder choice are saved all the same.
+    ' Issue 22: another process of the program's name, as a second instance, keeps running.
     <Fact>
     Public Sub ClosingAsApplicationExitDoesSavesTheOutputSettings()
         Dim folder As String = Path.Combine(WorkFolder, "kept")
+        Dim other As String = Path.Combine(WorkFolder, "FreeVideoConverter")
+        Directory.CreateDirectory(WorkFolder)
+        File.Copy("/bin/sleep", other, True)
+        Dim instance As Process = Process.Start(New ProcessStartInfo(other, "60") With {.UseShellExecute = False})
         OnUi(Sub()
                  w.TextBox1.Text = folder
                  w.comboFormat.Text = "3gp"
@@ -48,6 +53,8 @@ Public Class SettingsTests
         Assert.Equal(folder, IniFile.LireINI("VideoConverter", "OutputPath"))
         Assert.Equal("3gp", IniFile.LireINI("VideoConverter", "DefaultOuputFormat"))
         Assert.Equal(If(OnUi(Function() w.checkFilePath.Checked), "TRUE", "FALSE"), IniFile.LireINI("VideoConverter", "Modepath"))
+        Assert.False(instance.WaitForExit(1000))
+        instance.Kill()
     End Sub
 
 End Class
