@@ -81,7 +81,7 @@ Module IniFile
         On Error GoTo 0
     End Function
     Function ShellExecLaunchFile(ByVal strPathFile As String, ByVal strOpenInPath As String, ByVal strArguments As String) As Long
-        ShellExecLaunchFile = ShellExecute(0&, "Open", strPathFile, "", strOpenInPath, SW_SHOWNORMAL)
+        ShellExecLaunchFile = ShellExecute(0&, "Open", strPathFile, strArguments, strOpenInPath, SW_SHOWNORMAL)
     End Function
     ''' <summary>
     ''' Returns an empty string when the section or key is missing, or when the call throws. Values

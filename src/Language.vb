@@ -18,5 +18,6 @@ Module language
             Langue(varCp) = Lig.ReadLine
             varCp = varCp + 1
         Loop
+        Lig.Close()
     End Sub
 End Module

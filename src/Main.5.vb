@@ -13,7 +13,7 @@ Partial Public Class Main
 
     Private Sub launchTranscode()
 
-        ' Any runtime error jumps to WhereIsError and ends the routine without a message.
+        ' Any runtime error jumps to WhereIsError, which shows it and ends the routine.
         On Error GoTo WhereIsError
         ' Nothing starts while a cancel is pending; only the Start button clears the flag.
         If mcancelConversion Then Exit Sub
@@ -257,6 +257,7 @@ Partial Public Class Main
 
         Exit Sub
 WhereIsError:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Free Video Converter")
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click

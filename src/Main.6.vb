@@ -118,6 +118,8 @@ Partial Public Class Main
         ComboSize.Items.Add(videoSize)
         ComboSize.Text = videoSize
       End If
+      ' The saved aspect goes after the size, whose handler derives one from it.
+      ComboAspect.Text = VideoAspect
 
       ComboFps.Text = VideoFps
       ButtonManulVideoSize.Enabled = myOutFomrat.canWeSetManuelVideoSize
@@ -440,8 +442,8 @@ Partial Public Class Main
     Dim p As Integer
     Dim thisVersionNumber As Long
 
-    ' Any failure is swallowed, whether in the download, the file or a non-numeric version part.
-    ' No dialog appears, even when the check was started by hand.
+    ' Any failure, whether in the download, the file or a non-numeric version part, is shown only
+    ' when the check was started by hand.
     Try
       My.Computer.Network.DownloadFile(UpdateLink, IniFile.storeAction & "update.dat")
 
@@ -503,6 +505,7 @@ Partial Public Class Main
       End If
 
     Catch ex As Exception
+      If manual Then MessageBox.Show(ex.Message, language.Langue(96), MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Try
   End Sub
 
