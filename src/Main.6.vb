@@ -406,6 +406,7 @@ Partial Public Class Main
   Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
     ' The audio options are visible only while audio is included.
     GroupBox3.Visible = CheckBox3.Checked
+    Call SavePreferenceSettings()
   End Sub
 
   Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click

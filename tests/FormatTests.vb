@@ -203,6 +203,16 @@ Public Class FormatTests
                  Assert.Equal("MPEG-4", w.ComboVideo.Text)
                  w.comboFormat.Text = "Avi"
                  Assert.Equal(mine, Settings(w))
+                 ' Issue 22: so is the audio choice, which another format's restore overwrote.
+                 w.CheckBox3.Checked = False
+                 w.comboFormat.Text = "Mp4"
+                 w.CheckBox3.Checked = True
+                 w.comboFormat.Text = "Avi"
+                 Assert.False(w.CheckBox3.Checked)
+                 w.comboFormat.Text = "Mp4"
+                 Assert.True(w.CheckBox3.Checked)
+                 w.comboFormat.Text = "Avi"
+                 w.CheckBox3.Checked = True
              End Sub)
     End Sub
 
