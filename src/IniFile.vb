@@ -75,8 +75,7 @@ Module IniFile
     ''' </summary>
     Function FileExist(ByVal Fichier As String) As Boolean
         On Error Resume Next
-        Dim lon As Long
-        lon = FileLen(Fichier)
+        FileLen(Fichier)
         FileExist = (Err.Number <= 0)
         On Error GoTo 0
     End Function
@@ -91,9 +90,8 @@ Module IniFile
 
         Dim retour As String = ""
         Try
-            Dim NumLen As Integer
             Dim BufHeap As New StringBuilder(MAX_ENTRY)
-            NumLen = GetPrivateProfileString(Entete, Variable, retour, BufHeap, MAX_ENTRY, Fichier)
+            GetPrivateProfileString(Entete, Variable, retour, BufHeap, MAX_ENTRY, Fichier)
             Return BufHeap.ToString
         Catch
             Return retour
@@ -111,11 +109,7 @@ Module IniFile
     ''' deleted.
     ''' </summary>
     Public Function SupprimeINI(ByVal Entete As String, Optional ByVal Variable As String = Nothing)
-        Dim Retour As Object
-        Dim s As String
-        s = Nothing
-        Retour = WritePrivateProfileString(Entete, Variable, s, Fichier)
-        Return Retour
+        Return WritePrivateProfileString(Entete, Variable, Nothing, Fichier)
     End Function
 
     ''' <summary>
@@ -126,8 +120,8 @@ Module IniFile
         Dim Arret As Integer, Compteur As Integer, idx As Integer, lres As Integer, buff As Byte()
         Dim enc As ASCIIEncoding, srs As String
         Dim retour As New ArrayList
-        ' The upper bound is 32768, so the array holds 32769 bytes, one more than the size passed.
-        buff = New Byte(32768) {}
+        ' The upper bound is MAX_ENTRY, so the array holds one byte more than the size passed.
+        buff = New Byte(MAX_ENTRY) {}
         Arret = 0
         Try
             lres = GetPrivateProfileSectionNames(buff, MAX_ENTRY, Fichier)

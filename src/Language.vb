@@ -6,18 +6,18 @@ Module language
     ''' Load the lines of a language file
     ''' </summary>
     Sub LoadLangue(ByVal langueName As String)
-        Dim Lig As System.IO.StreamReader
+        Dim reader As System.IO.StreamReader
         Dim filePath As String = directory & langueName & ".lng"
-        Dim varCp As Integer
+        Dim lineIndex As Integer
         ' Holds 98 entries, indices 0 to 97, so the file may have at most 98 lines; lines it lacks
         ' leave their entries Nothing.
         ReDim Langue(0 To 97)
-        Lig = File.OpenText(filePath)
-        varCp = 0
-        Do While Lig.EndOfStream <> True
-            Langue(varCp) = Lig.ReadLine
-            varCp = varCp + 1
+        reader = File.OpenText(filePath)
+        lineIndex = 0
+        Do While reader.EndOfStream <> True
+            Langue(lineIndex) = reader.ReadLine
+            lineIndex = lineIndex + 1
         Loop
-        Lig.Close()
+        reader.Close()
     End Sub
 End Module

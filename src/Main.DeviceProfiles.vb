@@ -5,13 +5,11 @@ Partial Public Class Main
 
     Private Sub showErrors()
         Dim i As Integer
-        Dim util As Object
-        Dim total As Object
+        Dim errorCount As Integer
         Try
-            util = VideoCoderX.getErrorCount()
-            If util > 0 Then
-                total = util - 1
-                For i = 0 To total
+            errorCount = VideoCoderX.getErrorCount()
+            If errorCount > 0 Then
+                For i = 0 To errorCount - 1
                     ListBox1.Items.Add("    " & VideoCoderX.getErrorAt(i))
                 Next
             End If

@@ -78,7 +78,7 @@ sort:
     Private Function findNameFromPath(ByVal mPath As String) As String
         Dim i As Integer
 
-        Dim monNewFile As String = New String("")
+        Dim monNewFile As String = ""
 
         ' Returns the text after the last backslash, or "" if there is none.
         For i = mPath.Length To 1 Step -1
@@ -159,7 +159,7 @@ sort:
 
     ' Closing, not Closed: under Mono, Application.Exit (File > Quit, NewVersion's Download) raises
     ' FormClosing alone.
-    Private Sub Main_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Main_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 
         IniFile.EcrireINI("VideoConverter", "OutputPath", TextBox1.Text)
   
@@ -213,8 +213,8 @@ sort:
 
         securite.SwitchToPlusMode()
 
-        myOutFomrat = New outFormat()
-        myOutFomrat.constructAudioLanguage()
+        myOutFormat = New outFormat()
+        myOutFormat.constructAudioLanguage()
 
         ListView1.AllowDrop = True
         ReDim _progressBars(0)
@@ -285,26 +285,24 @@ sort:
         CheckBox2.Checked = True
     End Sub
 
-    Private Function timeToString(ByVal val_Renamed As Integer) As String
+    Private Function timeToString(ByVal seconds As Integer) As String
         Dim Hours As Integer
         Dim Mins As Integer
         Dim Secs As Integer
 
 
         Dim DValue As Double
-        Dim result As String
 
         ' "\" is integer division. For example, 3725 s gives 1 h, 2 min and 5 s, shown as
         ' "01:02:05". "##00" pads to two digits but does not cut, so 100 hours shows as "100".
-        DValue = val_Renamed
+        DValue = seconds
         Hours = CInt(DValue \ 60 \ 60)
-        DValue = val_Renamed - (Hours * 60 * 60)
+        DValue = seconds - (Hours * 60 * 60)
         Mins = CInt(DValue \ 60)
         DValue = DValue - (Mins * 60)
         Secs = CInt(DValue)
 
-        result = Format(Hours, "##00") & ":" & Format(Mins, "##00") & ":" & Format(Secs, "##00")
-        timeToString = result
+        timeToString = Format(Hours, "##00") & ":" & Format(Mins, "##00") & ":" & Format(Secs, "##00")
     End Function
 
 #Region "Gestion ListView"
@@ -315,13 +313,12 @@ sort:
         If isConverting Then Exit Sub
         Dim myList As String()
         myList = CType(e.Data.GetData(DataFormats.FileDrop), String())
-        Dim i As Long = 0
         Dim cpt As Long = myList.GetUpperBound(0)
         Dim item As Long
 
-        For item = i To cpt
+        For item = 0 To cpt
             If canAddFile(myList(item)) Then
-                AddInList((myList(item)))
+                AddInList(myList(item))
             Else
                 Call MsgBox(language.Langue(34) + ": " & vbNewLine + myList(item), MsgBoxStyle.Information, "Free Video Converter")
             End If
@@ -371,17 +368,17 @@ sort:
 
         For X As Integer = 0 To ListView1.Items.Count - 1
 
-            Dim numZ As Long = 0
+            Dim barX As Integer = 0
 
             ' Columns 0 to 3 come before the progress column, so their summed width is the bar's
             ' X.
             For i As Integer = 0 To 3
-                numZ += ListView1.Columns(i).Width
+                barX += ListView1.Columns(i).Width
             Next
 
             Dim r As Rectangle = ListView1.Items(X).Bounds
 
-            _progressBars(X).SetBounds(CType(numZ, Integer), r.Y, ListView1.Columns(4).Width, r.Height)
+            _progressBars(X).SetBounds(barX, r.Y, ListView1.Columns(4).Width, r.Height)
 
         Next
     End Sub

@@ -31,7 +31,7 @@ Partial Public Class Main
     audioBitrate = IniFile.LireINI(comboFormat.Text & "_SETTINGS", "AudioBitrate")
     audioDisable = IniFile.LireINI(comboFormat.Text & "_SETTINGS", "AudioDisable")
 
-    Call myOutFomrat.constructFormat(comboFormat.Text)
+    Call myOutFormat.constructFormat(comboFormat.Text)
 
     ' "Audio Only" hides the video options and forces audio on, locking the box so it cannot be
     ' cleared.
@@ -52,51 +52,50 @@ Partial Public Class Main
     ComboChannel.Items.Clear()
     ComboAudioBitRate.Items.Clear()
 
-    maCollection = New Collection
-    maCollection = myOutFomrat.getVideoCollection
+    maCollection = myOutFormat.getVideoCollection
     For x = 1 To maCollection.Count
       ComboVideo.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getAudioCollection
+    maCollection = myOutFormat.getAudioCollection
     For x = 1 To maCollection.Count
       ComboAudio.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getVideoAspectCollection
+    maCollection = myOutFormat.getVideoAspectCollection
     For x = 1 To maCollection.Count
       ComboAspect.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getVideoSizeCollection
+    maCollection = myOutFormat.getVideoSizeCollection
     For x = 1 To maCollection.Count
       ComboSize.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getVideoFpsCollection
+    maCollection = myOutFormat.getVideoFpsCollection
     For x = 1 To maCollection.Count
       ComboFps.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
 
-    maCollection = myOutFomrat.getAudioFrequencyCollection
+    maCollection = myOutFormat.getAudioFrequencyCollection
     For x = 1 To maCollection.Count
       ComboFrequency.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getAudioChannelCollection
+    maCollection = myOutFormat.getAudioChannelCollection
     For x = 1 To maCollection.Count
       ComboChannel.Items.Add(maCollection(x).ToString)
     Next
 
     maCollection.Clear()
-    maCollection = myOutFomrat.getAudioBitrateCollection
+    maCollection = myOutFormat.getAudioBitrateCollection
     For x = 1 To maCollection.Count
       ComboAudioBitRate.Items.Add(maCollection(x).ToString)
     Next
@@ -122,10 +121,10 @@ Partial Public Class Main
       ComboAspect.Text = VideoAspect
 
       ComboFps.Text = VideoFps
-      ButtonManulVideoSize.Enabled = myOutFomrat.canWeSetManuelVideoSize
+      ButtonManulVideoSize.Enabled = myOutFormat.canWeSetManuelVideoSize
 
-      NumericBitRate.Maximum = myOutFomrat.maxVideoBitrate
-      NumericBitRate.Minimum = myOutFomrat.minVideoBitrate
+      NumericBitRate.Maximum = myOutFormat.maxVideoBitrate
+      NumericBitRate.Minimum = myOutFormat.minVideoBitrate
       ' Value must fall between Minimum and Maximum or NumericUpDown throws
       ' ArgumentOutOfRangeException. Val gives 0 for an empty or non-numeric saved bitrate.
       ' Setting Value also runs the 9000 cap in the ValueChanged handler.
@@ -143,20 +142,20 @@ Partial Public Class Main
       End If
 
     Else
-      ComboVideo.Text = myOutFomrat.getRecommandedVideo
-      ComboAudio.Text = myOutFomrat.getRecommandedAudio
+      ComboVideo.Text = myOutFormat.getRecommandedVideo
+      ComboAudio.Text = myOutFormat.getRecommandedAudio
 
-      ComboSize.Text = myOutFomrat.getRecommandedVideoSize
-      ComboFps.Text = myOutFomrat.getRecommandedVideoFps
-      ButtonManulVideoSize.Enabled = myOutFomrat.canWeSetManuelVideoSize
+      ComboSize.Text = myOutFormat.getRecommandedVideoSize
+      ComboFps.Text = myOutFormat.getRecommandedVideoFps
+      ButtonManulVideoSize.Enabled = myOutFormat.canWeSetManuelVideoSize
 
-      NumericBitRate.Maximum = myOutFomrat.maxVideoBitrate
-      NumericBitRate.Minimum = myOutFomrat.minVideoBitrate
-      NumericBitRate.Value = myOutFomrat.recommandedVideoBitrate
+      NumericBitRate.Maximum = myOutFormat.maxVideoBitrate
+      NumericBitRate.Minimum = myOutFormat.minVideoBitrate
+      NumericBitRate.Value = myOutFormat.recommandedVideoBitrate
 
-      ComboFrequency.Text = myOutFomrat.recommandedAudioFrequency
-      ComboChannel.Text = myOutFomrat.recommandedAudioChannel
-      ComboAudioBitRate.Text = myOutFomrat.recommandedAudioBitRate
+      ComboFrequency.Text = myOutFormat.recommandedAudioFrequency
+      ComboChannel.Text = myOutFormat.recommandedAudioChannel
+      ComboAudioBitRate.Text = myOutFormat.recommandedAudioBitRate
 
       CheckBox3.Checked = True
 
@@ -233,7 +232,7 @@ Partial Public Class Main
     ' Only these formats have size, aspect and fps lists that depend on the video codec. Picking a
     ' codec here replaces the user's size, fps and bitrate with the recommended ones.
     If comboFormat.Text = "3g2" Or comboFormat.Text = "3gp" Or comboFormat.Text = "Asf" Or comboFormat.Text = "Avi" Or comboFormat.Text = "iPod" Or comboFormat.Text = "iPhone" Then
-      myOutFomrat.constructFormatFromCodec(comboFormat.Text, ComboVideo.Text)
+      myOutFormat.constructFormatFromCodec(comboFormat.Text, ComboVideo.Text)
 
       ComboSize.Items.Clear()
       ComboAspect.Items.Clear()
@@ -242,33 +241,31 @@ Partial Public Class Main
       Dim x As Integer
       Dim maCollection As Collection
 
-      maCollection = New Collection
-      maCollection.Clear()
-      maCollection = myOutFomrat.getVideoAspectCollection
+      maCollection = myOutFormat.getVideoAspectCollection
       For x = 1 To maCollection.Count
         ComboAspect.Items.Add(maCollection(x).ToString)
       Next
 
       maCollection.Clear()
-      maCollection = myOutFomrat.getVideoSizeCollection
+      maCollection = myOutFormat.getVideoSizeCollection
       For x = 1 To maCollection.Count
         ComboSize.Items.Add(maCollection(x).ToString)
       Next
 
       maCollection.Clear()
-      maCollection = myOutFomrat.getVideoFpsCollection
+      maCollection = myOutFormat.getVideoFpsCollection
       For x = 1 To maCollection.Count
         ComboFps.Items.Add(maCollection(x).ToString)
       Next
 
-      ComboSize.Text = myOutFomrat.getRecommandedVideoSize
+      ComboSize.Text = myOutFormat.getRecommandedVideoSize
       ComboAspect.Text = returnAspectFromSize(ComboSize.Text)
-      ComboFps.Text = myOutFomrat.getRecommandedVideoFps
-      ButtonManulVideoSize.Enabled = myOutFomrat.canWeSetManuelVideoSize
+      ComboFps.Text = myOutFormat.getRecommandedVideoFps
+      ButtonManulVideoSize.Enabled = myOutFormat.canWeSetManuelVideoSize
 
-      NumericBitRate.Maximum = myOutFomrat.maxVideoBitrate
-      NumericBitRate.Minimum = myOutFomrat.minVideoBitrate
-      NumericBitRate.Value = myOutFomrat.recommandedVideoBitrate
+      NumericBitRate.Maximum = myOutFormat.maxVideoBitrate
+      NumericBitRate.Minimum = myOutFormat.minVideoBitrate
+      NumericBitRate.Value = myOutFormat.recommandedVideoBitrate
 
     End If
 
@@ -281,54 +278,51 @@ Partial Public Class Main
 
     ' For 3gp the frequency, channel and bitrate lists depend on the audio codec.
     If comboFormat.Text = "3gp" Then
-      myOutFomrat.constructFormatAudioFromCodec(comboFormat.Text, ComboAudio.Text)
+      myOutFormat.constructFormatAudioFromCodec(comboFormat.Text, ComboAudio.Text)
       ComboFrequency.Items.Clear()
       ComboChannel.Items.Clear()
       ComboAudioBitRate.Items.Clear()
 
-      maCollection = New Collection
-      maCollection.Clear()
-      maCollection = myOutFomrat.getAudioFrequencyCollection
+      maCollection = myOutFormat.getAudioFrequencyCollection
       For x = 1 To maCollection.Count
         ComboFrequency.Items.Add(maCollection(x).ToString)
       Next
 
       maCollection.Clear()
-      maCollection = myOutFomrat.getAudioChannelCollection
+      maCollection = myOutFormat.getAudioChannelCollection
       For x = 1 To maCollection.Count
         ComboChannel.Items.Add(maCollection(x).ToString)
       Next
 
       maCollection.Clear()
-      maCollection = myOutFomrat.getAudioBitrateCollection
+      maCollection = myOutFormat.getAudioBitrateCollection
       For x = 1 To maCollection.Count
         ComboAudioBitRate.Items.Add(maCollection(x).ToString)
       Next
 
-      ComboFrequency.Text = myOutFomrat.recommandedAudioFrequency
-      ComboChannel.Text = myOutFomrat.recommandedAudioChannel
-      ComboAudioBitRate.Text = myOutFomrat.recommandedAudioBitRate
+      ComboFrequency.Text = myOutFormat.recommandedAudioFrequency
+      ComboChannel.Text = myOutFormat.recommandedAudioChannel
+      ComboAudioBitRate.Text = myOutFormat.recommandedAudioBitRate
 
     End If
 
     ' AC3 rebuilds only the bitrate list, yet it resets frequency, channel and bitrate to the
     ' recommended values. With 3gp and AC3 both blocks run, and this one sets the values last.
     If ComboAudio.Text = "AC3" Then
-      myOutFomrat.constructFormatAudioFromCodec(comboFormat.Text, ComboAudio.Text)
+      myOutFormat.constructFormatAudioFromCodec(comboFormat.Text, ComboAudio.Text)
 
       ComboAudioBitRate.Items.Clear()
-      Dim z As New Collection
+      Dim z As Collection
       Dim y As Integer
 
-      z.Clear()
-      z = myOutFomrat.getAudioBitrateCollection
+      z = myOutFormat.getAudioBitrateCollection
       For y = 1 To z.Count
         ComboAudioBitRate.Items.Add(z(y).ToString)
       Next
 
-      ComboFrequency.Text = myOutFomrat.recommandedAudioFrequency
-      ComboChannel.Text = myOutFomrat.recommandedAudioChannel
-      ComboAudioBitRate.Text = myOutFomrat.recommandedAudioBitRate
+      ComboFrequency.Text = myOutFormat.recommandedAudioFrequency
+      ComboChannel.Text = myOutFormat.recommandedAudioChannel
+      ComboAudioBitRate.Text = myOutFormat.recommandedAudioBitRate
 
 
     End If
@@ -345,7 +339,7 @@ Partial Public Class Main
   End Sub
 
   Private Sub HomepageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomepageToolStripMenuItem.Click
-    Dim lret As Long = IniFile.ShellExecLaunchFile("http://www.videotools.example/indexEn.html", "", "")
+    IniFile.ShellExecLaunchFile("http://www.videotools.example/indexEn.html", "", "")
   End Sub
 
   Private Sub OPenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OPenToolStripMenuItem.Click
@@ -435,12 +429,12 @@ Partial Public Class Main
 
   Private Sub myUpdate(ByVal manual As Boolean)
     Dim UpdateLink As String = "http://www.videotools.example/update/UpdateFVC.txt"
-    Dim tmn As String
+    Dim releaseNotes As String
     Dim i As Integer
     Dim lastVersionNumber As Long
-    Dim iv, ig, ir As Integer
-    Dim ua() As String
-    Dim p As Integer
+    Dim major, minor, revision As Integer
+    Dim versionParts() As String
+    Dim build As Integer
     Dim thisVersionNumber As Long
 
     ' Any failure, whether in the download, the file or a non-numeric version part, is shown only
@@ -450,7 +444,7 @@ Partial Public Class Main
 
       Dim reader As StreamReader
       reader = File.OpenText(IniFile.storeAction & "update.dat")
-      tmn = ""
+      releaseNotes = ""
       i = 0
       Dim ligne As String = ""
       Dim firstLine As String = ""
@@ -461,7 +455,7 @@ Partial Public Class Main
         If i = 0 Then
           firstLine = ligne
         Else
-          tmn = tmn & ligne & vbCrLf
+          releaseNotes = releaseNotes & ligne & vbCrLf
         End If
         i = i + 1
       End While
@@ -469,33 +463,33 @@ Partial Public Class Main
       reader.Close()
       Kill(IniFile.storeAction & "update.dat")
 
-      ua = firstLine.Split("."c)
-      iv = 0
-      ig = 0
-      p = 0
-      ir = 0
+      versionParts = firstLine.Split("."c)
+      major = 0
+      minor = 0
+      build = 0
+      revision = 0
       ' A first line without exactly four dot-separated parts leaves every part at zero, so the
       ' latest version counts as 0 and no update is offered.
-      If UBound(ua) = 3 Then
-        iv = ua(0)
-        ig = ua(1)
-        p = ua(2)
-        ir = ua(3)
+      If UBound(versionParts) = 3 Then
+        major = versionParts(0)
+        minor = versionParts(1)
+        build = versionParts(2)
+        revision = versionParts(3)
       End If
 
-      lastVersionNumber = iv * 10000000 + ig * 100000 + p * 1000 + ir
-      ua = Application.ProductVersion.Split("."c)
-      If UBound(ua) = 3 Then
-        iv = ua(0)
-        ig = ua(1)
-        p = ua(2)
-        ir = ua(3)
+      lastVersionNumber = major * 10000000 + minor * 100000 + build * 1000 + revision
+      versionParts = Application.ProductVersion.Split("."c)
+      If UBound(versionParts) = 3 Then
+        major = versionParts(0)
+        minor = versionParts(1)
+        build = versionParts(2)
+        revision = versionParts(3)
       End If
 
-      thisVersionNumber = iv * 10000000 + ig * 100000 + p * 1000 + ir
+      thisVersionNumber = major * 10000000 + minor * 100000 + build * 1000 + revision
       If thisVersionNumber < lastVersionNumber Then
         NewVersion.Owner = Me
-        NewVersion.TextBox1.Text = tmn
+        NewVersion.TextBox1.Text = releaseNotes
         NewVersion.ShowDialog(Me)
       Else
         ' manual only decides whether the up-to-date message appears. A newer version is shown
@@ -606,7 +600,7 @@ Partial Public Class Main
   End Sub
 
   Private Sub OpenOutputDirectoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenOutputDirectoryToolStripMenuItem.Click, ToolStripButton6.Click
-    Dim lret As Long = IniFile.ShellExecLaunchFile(TextBox1.Text, "", "")
+    IniFile.ShellExecLaunchFile(TextBox1.Text, "", "")
   End Sub
 
   Private Sub ConfigureOutputDirectoryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfigureOutputDirectoryToolStripMenuItem.Click

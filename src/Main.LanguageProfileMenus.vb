@@ -154,7 +154,6 @@ Partial Public Class Main
         End If
 
         Dim entry As String
-        Dim count As Integer = 0
         entry = Dir(Application.StartupPath & "\profiles\", FileAttribute.Hidden Or
                         FileAttribute.System Or
                         FileAttribute.Directory Or
@@ -178,7 +177,6 @@ Partial Public Class Main
 
     Private Sub getAllLanguage()
         Dim entry As String
-        Dim count As Integer = 0
 
         entry = Dir(Application.StartupPath & "\lang\", FileAttribute.Hidden Or
             FileAttribute.System Or
@@ -221,7 +219,7 @@ Partial Public Class Main
     End Sub
 
     Private Function getPathFromName(ByVal mFile As String) As String
-        Dim sFiltered As String = New String("".ToCharArray)
+        Dim sFiltered As String = ""
 
         ' Mid is 1-based, so the scan runs from the last character down to the first.
         For lx As Integer = mFile.Length To 1 Step -1
@@ -269,10 +267,10 @@ Partial Public Class Main
             ' All files of one multiselection share a folder, so the first one sets the next
             ' starting directory.
             If i = 0 Then
-                RepInit = getPathFromName(ofd.FileNames(i).ToString())
+                RepInit = getPathFromName(ofd.FileNames(i))
             End If
-            If canAddFile(ofd.FileNames(i).ToString()) Then
-                AddInList(ofd.FileNames(i).ToString())
+            If canAddFile(ofd.FileNames(i)) Then
+                AddInList(ofd.FileNames(i))
             End If
         Next
         IniFile.EcrireINI("Converter", "INITPATH", RepInit)

@@ -66,15 +66,15 @@ Partial Public Class Main
                 Dim tmp() As String
                 tmp = ComboSize.Text.Split(" ")
 
-                Dim hm0, hm2 As Long
+                Dim videoWidth, videoHeight As Long
 
                 ' Same "width x height" layout as the size list, e.g. "640 x 480" gives 640 and
                 ' 480; fewer than three parts raises an error and ends the routine.
-                hm0 = Val(tmp(0))
-                hm2 = Val(tmp(2))
+                videoWidth = Val(tmp(0))
+                videoHeight = Val(tmp(2))
 
-                VideoCoderX.SetOutput_Video_width(hm0)
-                VideoCoderX.setOutput_Video_height(hm2)
+                VideoCoderX.SetOutput_Video_width(videoWidth)
+                VideoCoderX.setOutput_Video_height(videoHeight)
             End If
 
             ' The box is in kilobits, e.g. 800 becomes 800000.
@@ -324,16 +324,16 @@ WhereIsError:
             If isConverting Then Exit Sub
             If ListView1.SelectedItems.Count <= 0 Then Exit Sub
 
-            Dim ooo As Object
-            Dim hm As Integer
-            ooo = New String(ListView1.SelectedItems(0).ToolTipText)
-            VideoCoderX.setInputFileName(ooo)
+            Dim inputFile As String
+            Dim i As Integer
+            inputFile = ListView1.SelectedItems(0).ToolTipText
+            VideoCoderX.setInputFileName(inputFile)
 
             MaskedTextBox1.Text = ListView1.SelectedItems(0).SubItems(1).Text
             MaskedTextBox2.Text = ListView1.SelectedItems(0).SubItems(2).Text
 
-            For hm = 0 To VideoCoderX.getAudioStreamsCount() - 1
-                VideoCoderX.retrieveAudioStream(hm)
+            For i = 0 To VideoCoderX.getAudioStreamsCount() - 1
+                VideoCoderX.retrieveAudioStream(i)
                 If VideoCoderX.currentAudioID = Val(Mid(ListView1.SelectedItems(0).SubItems(3).Text, 2, Len(ListView1.SelectedItems(0).SubItems(3).Text) - 2)) Then
                     ComboBox3.Text = "[" + Format(VideoCoderX.currentAudioID, "###000") + "] - "
                 End If
@@ -357,9 +357,9 @@ WhereIsError:
 
             ' A start of zero previews at position 6 rather than 0; HD files get no preview.
             If StringToTime(ListView1.SelectedItems(0).SubItems(1).Text) = 0 Then
-                If isHDFile(ooo) = False Then VideoCoderX.previewVideoAt(6)
+                If isHDFile(inputFile) = False Then VideoCoderX.previewVideoAt(6)
             Else
-                If isHDFile(ooo) = False Then VideoCoderX.previewVideoAt(StringToTime(ListView1.SelectedItems(0).SubItems(1).Text))
+                If isHDFile(inputFile) = False Then VideoCoderX.previewVideoAt(StringToTime(ListView1.SelectedItems(0).SubItems(1).Text))
             End If
 
         Catch expt As Exception
@@ -674,16 +674,16 @@ WhereIsError:
 
 #Region "Others functions"
     Public Function returnAspectFromSize(ByVal size As String) As String
-        Dim myReturn As String
+        Dim entry As String
 
         ' An empty size or the same text as language.Langue(51) gives no aspect.
         If size.Length <= 0 Then Return ""
 
-        Dim aa, bb As Long
-        Dim myAspect As Double, myExpr1 As Double
-        Dim fl As String, myTest As Boolean
-        Dim the1, the2 As Long
-        Dim tmp() As String, sp() As String
+        Dim width, height As Long
+        Dim myAspect As Double, entryAspect As Double
+        Dim matchingAspect As String, found As Boolean
+        Dim entryWidth, entryHeight As Long
+        Dim tmp() As String, entryParts() As String
 
         tmp = size.Split(" ")
 
@@ -691,34 +691,34 @@ WhereIsError:
 
         ' The size text must have at least three space-separated parts, e.g. "640 x 480", or
         ' indexing tmp(2) throws to the caller.
-        aa = Val(tmp(0))
-        bb = Val(tmp(2))
+        width = Val(tmp(0))
+        height = Val(tmp(2))
 
         ' A zero height yields Infinity or NaN, not an exception, so no entry matches and "4:3" is
         ' returned.
-        myAspect = aa / bb
+        myAspect = width / height
 
-        myTest = False
-        fl = ""
+        found = False
+        matchingAspect = ""
 
-        For kk As Integer = 0 To ComboAspect.Items.Count - 1
+        For i As Integer = 0 To ComboAspect.Items.Count - 1
 
-            myReturn = ComboAspect.Items(kk).ToString()
-            sp = myReturn.Split(":")
+            entry = ComboAspect.Items(i).ToString()
+            entryParts = entry.Split(":")
 
-            If sp.Length > 1 Then
+            If entryParts.Length > 1 Then
 
-                the1 = Val(sp(0))
-                the2 = Val(sp(1))
+                entryWidth = Val(entryParts(0))
+                entryHeight = Val(entryParts(1))
 
-                myExpr1 = the1 / the2
+                entryAspect = entryWidth / entryHeight
 
                 ' Ratios are compared to one decimal, e.g. 640 x 480 gives 1.33 and matches 4:3,
                 ' and 1280 x 720 gives 1.78 and matches 16:9. Math.Round rounds halves to even, so
                 ' 5:4 (1.25) and 11:9 (1.22) both become 1.2, and the entry listed first wins.
-                If Math.Round(myExpr1, 1) = Math.Round(myAspect, 1) Then
-                    fl = ComboAspect.Items(kk).ToString()
-                    myTest = True
+                If Math.Round(entryAspect, 1) = Math.Round(myAspect, 1) Then
+                    matchingAspect = ComboAspect.Items(i).ToString()
+                    found = True
                     Exit For
                 End If
             End If
@@ -726,10 +726,10 @@ WhereIsError:
         Next
 
         ' "4:3" is the fallback when no list entry has a matching ratio.
-        If myTest = False Then
+        If found = False Then
             Return "4:3"
         Else
-            Return fl
+            Return matchingAspect
         End If
 
     End Function

@@ -187,7 +187,7 @@ Partial Public Class Main
     ''' Defaults to False, so a new form starts idle until conversion code sets it.
     ''' </summary>
     Dim isConverting As Boolean
-    Dim myOutFomrat As outFormat
+    Dim myOutFormat As outFormat
 
 
     ''' <summary>

@@ -1,8 +1,7 @@
 Public Class NewVersion
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        Dim nb As Long
-        nb = IniFile.ShellExecLaunchFile("https://updates.example/appli/Setup_FreeVideoConverter.exe", "", "")
+        IniFile.ShellExecLaunchFile("https://updates.example/appli/Setup_FreeVideoConverter.exe", "", "")
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Application.Exit()
         Me.Close()

@@ -115,7 +115,7 @@ Public Class FormatTests
     <Fact>
     Public Sub EachFormatFillsItsListsAndSelectsItsRecommendedValues()
         Dim w As Main = MainWindow()
-        Dim o As outFormat = GetType(Main).GetField("myOutFomrat", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(w)
+        Dim o As outFormat = GetType(Main).GetField("myOutFormat", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(w)
         OnUi(Sub() w.comboFormat.Text = "Zune")
         For Each format As String In OnUi(Function() Texts(w.comboFormat.Items))
             OnUi(Sub()
