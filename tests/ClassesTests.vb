@@ -1,4 +1,4 @@
-' Issue 6: the About, FirstLanguage, FlyingBitRate and FlyingSize dialogs as Main opens them, custom
+' The About, FirstLanguage, FlyingBitRate and FlyingSize dialogs as Main opens them, custom
 ' profiles saved and applied again, and what the free mode refuses.
 Public Class ClassesTests
 
@@ -155,7 +155,7 @@ Public Class ClassesTests
     <Fact>
     Public Sub FreeModeRefusesFlvProfileSavingAndBitratesOver9000WithTheAboutBox()
         Dim w As Main = MainWindow()
-        ' Issue 13: no saved licence passes, neither the serial that the first serial rule made for
+        ' No saved licence passes, neither the serial that the first serial rule made for
         ' its name, with no server to ask, nor an empty one.
         For Each code As String In {"CSZU872SLG3NNVJK", ""}
             IniFile.EcrireINI("LICENCE", "Nom", "Some User")

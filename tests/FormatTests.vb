@@ -1,5 +1,5 @@
-' Issue 5 and the device profiles of issue 7: the output formats' lists and recommended values, the
-' lists that follow the codecs, the settings each format keeps, and every device profile entry.
+' The output formats' lists and recommended values, the lists that follow the codecs, the settings
+' each format keeps, and every device profile entry.
 Public Class FormatTests
     Implements IDisposable
 
@@ -203,7 +203,7 @@ Public Class FormatTests
                  Assert.Equal("MPEG-4", w.ComboVideo.Text)
                  w.comboFormat.Text = "Avi"
                  Assert.Equal(mine, Settings(w))
-                 ' Issue 22: so is the audio choice, which another format's restore overwrote.
+                 ' So is the audio choice, which another format's restore overwrote.
                  w.CheckBox3.Checked = False
                  w.comboFormat.Text = "Mp4"
                  w.CheckBox3.Checked = True

@@ -1,4 +1,4 @@
-' Issue 8: the update check against the update server stand-in (stubs/UpdateServer), which the
+' The update check against the update server stand-in (stubs/UpdateServer), which the
 ' Test target's http_proxy points the program at; the register dialog with that server down.
 Public Class ServerTests
 
@@ -52,7 +52,7 @@ Public Class ServerTests
         End Try
     End Sub
 
-    ' Issue 13: with no server to ask, the serial that the first serial rule made for the name is
+    ' With no server to ask, the serial that the first serial rule made for the name is
     ' refused as any other.
     <Fact>
     Public Sub RegisterRefusesTheSerialOfTheNameWithTheServerDown()

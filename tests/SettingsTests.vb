@@ -34,11 +34,11 @@ Public Class SettingsTests
         Assert.Equal(folder & "\clip(1).mp4", CallPrivate(w, "getTheOutputPath", "/tmp/x/clip.avi"))
     End Sub
 
-    ' Issue 12: File > Quit and Download end with Application.Exit, which under Mono raises
+    ' File > Quit and Download end with Application.Exit, which under Mono raises
     ' FormClosing alone; the output folder, format and folder choice are saved all the same.
-    ' Issue 22: another process of the program's name, as a second instance, keeps running.
+    ' Another process of the program's name, as a second instance, keeps running.
     <Fact>
-    Public Sub ClosingAsApplicationExitDoesSavesTheOutputSettings()
+    Public Sub ClosingAsApplicationExitSavesTheOutputSettings()
         Dim folder As String = Path.Combine(WorkFolder, "kept")
         Dim other As String = Path.Combine(WorkFolder, "FreeVideoConverter")
         Directory.CreateDirectory(WorkFolder)

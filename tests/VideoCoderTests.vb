@@ -66,7 +66,7 @@ Public Class VideoCoderTests
         Next
     End Sub
 
-    ' Issue 14: checked, "preview video during conversion" renews the picture while a file converts.
+    ' Checked, "preview video during conversion" renews the picture while a file converts.
     <Theory>
     <InlineData(True)>
     <InlineData(False)>
