@@ -313,10 +313,10 @@ sort:
         If isConverting Then Exit Sub
         Dim myList As String()
         myList = CType(e.Data.GetData(DataFormats.FileDrop), String())
-        Dim cpt As Long = myList.GetUpperBound(0)
+        Dim lastIndex As Long = myList.GetUpperBound(0)
         Dim item As Long
 
-        For item = 0 To cpt
+        For item = 0 To lastIndex
             If canAddFile(myList(item)) Then
                 AddInList(myList(item))
             Else

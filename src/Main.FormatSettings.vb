@@ -312,12 +312,10 @@ Partial Public Class Main
       myOutFormat.constructFormatAudioFromCodec(comboFormat.Text, ComboAudio.Text)
 
       ComboAudioBitRate.Items.Clear()
-      Dim z As Collection
-      Dim y As Integer
 
-      z = myOutFormat.getAudioBitrateCollection
-      For y = 1 To z.Count
-        ComboAudioBitRate.Items.Add(z(y).ToString)
+      maCollection = myOutFormat.getAudioBitrateCollection
+      For x = 1 To maCollection.Count
+        ComboAudioBitRate.Items.Add(maCollection(x).ToString)
       Next
 
       ComboFrequency.Text = myOutFormat.recommandedAudioFrequency

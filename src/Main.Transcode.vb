@@ -440,7 +440,7 @@ WhereIsError:
         ComboBox2.Items.Clear()
         ComboBox3.Items.Clear()
 
-        Dim pas As Long = 7
+        Dim nextTop As Long = 7
 
         If VideoCoderX.GethasVideo() Then
             For i As Integer = 0 To VideoCoderX.getVideoStreamsCount() - 1
@@ -450,9 +450,9 @@ WhereIsError:
             ComboBox2.SelectedIndex = 0
 
             Panel2.Top = 0
-            ' pas is the top of the next free slot: each shown panel pushes it down by its height
-            ' plus a 7-pixel gap.
-            pas = Panel2.Height + Panel2.Top + 7
+            ' nextTop is the top of the next free slot: each shown panel pushes it down by its
+            ' height plus a 7-pixel gap.
+            nextTop = Panel2.Height + Panel2.Top + 7
             Panel2.Visible = True
         Else
             Panel2.Visible = False
@@ -483,7 +483,7 @@ WhereIsError:
                 End If
 
                 Panel1.Visible = True
-                pas = Panel1.Height + Panel1.Top + 7
+                nextTop = Panel1.Height + Panel1.Top + 7
             Else
                 Panel1.Visible = False
             End If
@@ -491,8 +491,8 @@ WhereIsError:
             Panel1.Visible = False
         End If
 
-        PictureBox3.Top = pas
-        picVideo.Top = pas + 7
+        PictureBox3.Top = nextTop
+        picVideo.Top = nextTop + 7
 
         If VideoCoderX.getAudioStreamsCount() > 0 Then
             selectStreams(ComboBox2.SelectedIndex, ComboBox3.SelectedIndex)

@@ -48,23 +48,23 @@ Public Class customprofiles
             System.IO.Directory.CreateDirectory(Lieu)
         End If
 
-        Dim recherche As New Random
-        Dim cera As Boolean = True
+        Dim randomDigits As New Random
+        Dim nameTaken As Boolean = True
         Dim lenom As String = ""
-        Dim chframe As Integer
+        Dim i As Integer
         Dim leChiffre As Integer
         ' Picks a random 20-digit file name, such as 04718293650017283946.xml, and retries until
         ' no file has it. Two profiles may therefore share a display name without overwriting each
         ' other.
-        While (cera)
+        While (nameTaken)
             Dim nom As String = ""
-            For chframe = 0 To 19
-                leChiffre = recherche.Next(10)
+            For i = 0 To 19
+                leChiffre = randomDigits.Next(10)
                 nom = nom & leChiffre.ToString
             Next
             ' Lieu is joined without a separator, so defaultLocation must end with one.
             lenom = Lieu & nom & ".xml"
-            cera = IniFile.FileExist(lenom)
+            nameTaken = IniFile.FileExist(lenom)
         End While
 
 
